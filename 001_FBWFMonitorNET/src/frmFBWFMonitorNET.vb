@@ -67,7 +67,7 @@ Public Class frmFBWFMonitorNET
     ''' <summary>
     ''' Fills the state boxes at start so they hold values before the first button press.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmFBWFMonitorNET_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FBWFStatusUpdate()
     End Sub
 
